@@ -96,7 +96,7 @@ Public Class LoginForm1
     End Sub
 
     Sub CheckForUpdates()
-        Dim The_request As HttpWebRequest = HttpWebRequest.Create("https://updates.example/newestversion.txt")
+        Dim The_request As HttpWebRequest = HttpWebRequest.Create(MDIMain1.UpdateUrl)
         Try
             Dim The_response As HttpWebResponse = The_request.GetResponse()
             Dim The_x_Reader As StreamReader = New StreamReader(The_response.GetResponseStream())

@@ -1,0 +1,15 @@
+-- JASMINE's database: the tables and columns that the program's SQL uses, and the demo account.
+CREATE TABLE JasminAccount (IDTBAUTO INTEGER PRIMARY KEY AUTOINCREMENT, IDCorp VARCHAR(20), NameUser NVARCHAR(100),
+  MailUser VARCHAR(100), PasswordUser VARCHAR(100), Status VARCHAR(20));
+CREATE TABLE JasminLogs (IDTBAUTO INTEGER PRIMARY KEY AUTOINCREMENT, IDCorp VARCHAR(20), IDUser VARCHAR(100),
+  SaveDate DATETIME, LogCommand NVARCHAR(200));
+CREATE TABLE JasminFood (IDTBAUTO INTEGER PRIMARY KEY AUTOINCREMENT, IDCorp VARCHAR(20), IDKeyGenFood VARCHAR(20),
+  NameFood NVARCHAR(200), PriceFood NUMERIC, PicturesFood BLOB, TypeFood NVARCHAR(50), Status VARCHAR(20), SaveDate DATETIME);
+CREATE TABLE JasminQRCreate (IDTBAUTO INTEGER PRIMARY KEY AUTOINCREMENT, IDCorp VARCHAR(20), QRGenkeyShort VARCHAR(50),
+  TableNumber VARCHAR(20), CustomersNumber INTEGER, SaveDate1 DATETIME, Status VARCHAR(20), StatusTH NVARCHAR(50),
+  StatusNote NVARCHAR(200), ReceiveCustomerMoney NUMERIC, TypePay VARCHAR(20), Discount NUMERIC,
+  FoodCookingNumber INTEGER NOT NULL DEFAULT 0, FoodCancelNumber INTEGER NOT NULL DEFAULT 0);
+CREATE TABLE JasminOrderFood (IDTBAUTO INTEGER PRIMARY KEY AUTOINCREMENT, GenKeyAuto VARCHAR(50), IDCorp VARCHAR(20),
+  QRGenkeyShort VARCHAR(50), IDKeyGenFood VARCHAR(20), NameFood NVARCHAR(200), PriceFood NUMERIC, Status VARCHAR(20),
+  StatusTH NVARCHAR(50), Savedate DATETIME, SavedateCommand DATETIME);
+INSERT INTO JasminAccount (IDCorp, NameUser, MailUser, PasswordUser, Status) VALUES ('999999', 'demo', 'demo', 'demo', 'Enable');

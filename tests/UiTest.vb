@@ -1,0 +1,78 @@
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Base of every test: a fresh database made from the schema with MDIMain1 pointed at it, message boxes
+''' answered (and their texts kept) from a timer, and every form closed afterwards.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "jasmine-" & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly Messages As New List(Of String)
+    Protected Answer As DialogResult = DialogResult.OK
+    Private ReadOnly closer As New Timer With {.Interval = 100}
+
+    ''' <summary>The program's default form instances (LoginForm1, MDIMain1, ...).</summary>
+    Friend Shared ReadOnly Property Forms As Global.JASMINE.My.MyProject.MyForms
+        Get
+            Return Global.JASMINE.My.MyProject.Forms
+        End Get
+    End Property
+
+    Protected Sub New()
+        Directory.CreateDirectory(Folder)
+        MDIMain1.strconnection = "Data Source=" & Path.Combine(Folder, "jasmine.db")
+        MDIMain1.strconnection1 = MDIMain1.strconnection
+        MDIMain1.UpdateUrl = "http://127.0.0.1:9/newestversion.txt"
+        Exec(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql")))
+        AddHandler closer.Tick, AddressOf AnswerMessageBoxes
+        closer.Start()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    Protected Function Rows(ByVal sql As String) As DataTable
+        Using cn As New SqliteConnection(MDIMain1.strconnection)
+            Dim table As New DataTable()
+            Call New SqliteDataAdapter(sql, cn).Fill(table)
+            Return table
+        End Using
+    End Function
+
+    Protected Sub Exec(ByVal sql As String)
+        Using cn As New SqliteConnection(MDIMain1.strconnection)
+            cn.Open()
+            Call New SqliteCommand(sql, cn).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Raises a control's Click as a user's click does (a grid row is chosen with CurrentCell first).</summary>
+    Protected Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Protected Shared Sub ClickRow(ByVal grid As DataGridView, ByVal index As Integer)
+        grid.CurrentCell = grid.Rows(index).Cells(grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index)
+        Click(grid)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
+        For Each p As PropertyInfo In Forms.GetType().GetProperties()
+            If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(Forms, Nothing)
+        Next
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+End Class
