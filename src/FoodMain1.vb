@@ -68,7 +68,10 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         If ds.Tables("modelist").Rows.Count <> 0 Then
             With DataGridView1
                 .ReadOnly = True
+                .Columns.Clear()
                 .DataSource = ds.Tables("modelist")
+                ' Mono's grid makes no column for a Byte() field, so there the picture column is added.
+                If Not .Columns.Contains("PicturesFood") Then .Columns.Insert(5, New DataGridViewImageColumn With {.Name = "PicturesFood", .DataPropertyName = "PicturesFood"})
 
                 ' Column indexes follow the SELECT list order. DataGridView1_Click and ColorDG1
                 ' also rely on these positions (0 IDTBAUTO, 3 name, 4 price, 5 picture, 7 Status),

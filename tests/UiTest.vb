@@ -56,13 +56,27 @@ Public MustInherit Class UiTest
         End Using
     End Sub
 
-    ''' <summary>Raises a control's Click as a user's click does (a grid row is chosen with CurrentCell first).</summary>
-    Protected Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>Raises an event as the user's action does, through the control's own On... method.</summary>
+    Protected Shared Sub Raise(ByVal c As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
+    Protected Shared Sub Click(ByVal c As Control)
+        Raise(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Protected Shared Sub ClickLink(ByVal link As LinkLabel)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+    End Sub
+
+    ''' <summary>The newest JasminLogs row: IDCorp, IDUser, LogCommand.</summary>
+    Protected Function LastLog() As String
+        Dim r As DataRow = Rows("SELECT IDCorp, IDUser, LogCommand FROM JasminLogs ORDER BY IDTBAUTO DESC LIMIT 1").Rows(0)
+        Return r(0) & "|" & r(1) & "|" & r(2)
+    End Function
+
     Protected Shared Sub ClickRow(ByVal grid As DataGridView, ByVal index As Integer)
-        grid.CurrentCell = grid.Rows(index).Cells(grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index)
+        grid.CurrentCell = grid.Rows(index).Cells(grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
         Click(grid)
     End Sub
 
