@@ -33,6 +33,8 @@ Public Class Cooking1
     End Sub
     Sub ShowCook1()' ปรุงอาหารเหลือ
         DataGridView2.DataSource = Nothing
+        ' RowTemplate only affects rows created afterwards, so the height is set before binding.
+        DataGridView1.RowTemplate.Height = 72
 
         Dim objConnection As OleDbConnection = New OleDbConnection(strconnection)
         With objConnection
