@@ -44,6 +44,7 @@ Public Class KitchenTests
     Sub KitchenByTableListsTheWaitingTablesThenTheDishesOfTheChosenOne()
         Forms.Cooking1.Show()
         Assert.Equal({"Q1 5 12:00:00 3", "Q2 7 12:05:00 1"}, Shown(Forms.Cooking1.DataGridView1))
+        Assert.Equal(72, Forms.Cooking1.DataGridView1.Rows(0).Height)
         ClickRow(Forms.Cooking1.DataGridView1, 0)
         Assert.Equal({"Tom Yum 2", "Pad Thai 1"}, Shown(Forms.Cooking1.DataGridView2))
         Assert.False(Forms.Cooking1.ToolStripButton2.Enabled)

@@ -164,4 +164,17 @@ Public Class LoginTests
             Assert.Same(Forms.MDIMain1, child.MdiParent)
         Next
     End Sub
+
+    <Fact>
+    Sub ARefusedAccountShowsTheErrorAndLogs4101()
+        Exec("CREATE TRIGGER refuse BEFORE INSERT ON JasminAccount BEGIN SELECT RAISE(ABORT, 'refused'); END")
+        Dim register As RegisterUser = Forms.RegisterUser
+        register.Show()
+        For Each box As TextBox In {register.TextBox1, register.TextBox2, register.TextBox3, register.TextBox4}
+            box.Text = "1"
+        Next
+        register.Button1.PerformClick()
+        Assert.Equal({"ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101"}, Messages)
+        Assert.Equal("1|1|4101 : Account create fail", LastLog())
+    End Sub
 End Class
