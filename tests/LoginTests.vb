@@ -47,12 +47,8 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Sub TheBusinessBoxTakesDigitsAndBackspaceOnly()
-        For Each key As Char In "5" & Chr(8) & "a-"
-            Dim e As New KeyPressEventArgs(key)
-            Raise(Forms.LoginForm1.TextBox1, "OnKeyPress", e)
-            Assert.Equal(Not Char.IsDigit(key) AndAlso key <> Chr(8), e.Handled)
-        Next
+    Sub TheBusinessBoxTakesDigitsOnly()
+        AssertTakesDigitsOnly(Forms.LoginForm1.TextBox1)
     End Sub
 
     <Fact>

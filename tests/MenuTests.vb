@@ -68,11 +68,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub ThePriceBoxTakesDigitsAndBackspaceOnly()
-        For Each key As Char In "7" & Chr(8) & "x."
-            Dim e As New KeyPressEventArgs(key)
-            Raise(Forms.FoodNew1.TextBox2, "OnKeyPress", e)
-            Assert.Equal(Not Char.IsDigit(key) AndAlso key <> Chr(8), e.Handled)
-        Next
+    Sub ThePriceBoxTakesDigitsOnly()
+        AssertTakesDigitsOnly(Forms.FoodNew1.TextBox2)
     End Sub
 End Class

@@ -69,6 +69,15 @@ Public MustInherit Class UiTest
         Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
 
+    ''' <summary>Types a digit, Backspace, a letter and a sign: only the first two get through.</summary>
+    Protected Shared Sub AssertTakesDigitsOnly(ByVal box As TextBox)
+        For Each key As Char In "5" & Chr(8) & "a-"
+            Dim e As New KeyPressEventArgs(key)
+            Raise(box, "OnKeyPress", e)
+            Assert.Equal(Not Char.IsDigit(key) AndAlso key <> Chr(8), e.Handled)
+        Next
+    End Sub
+
     ''' <summary>The newest JasminLogs row: IDCorp, IDUser, LogCommand.</summary>
     Protected Function LastLog() As String
         Dim r As DataRow = Rows("SELECT IDCorp, IDUser, LogCommand FROM JasminLogs ORDER BY IDTBAUTO DESC LIMIT 1").Rows(0)
