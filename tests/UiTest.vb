@@ -97,5 +97,6 @@ Public MustInherit Class UiTest
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        Directory.Delete(Folder, True)
     End Sub
 End Class
