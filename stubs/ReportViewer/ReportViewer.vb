@@ -22,11 +22,10 @@ Namespace Microsoft.Reporting.WinForms
 
     Public Class ReportParameter
         Public Property Name As String
-        Public Property Value As String
 
+        ' No report is drawn, so the value is not kept.
         Public Sub New(ByVal name As String, ByVal value As String)
             Me.Name = name
-            Me.Value = value
         End Sub
     End Class
 
@@ -93,10 +92,8 @@ Namespace Microsoft.Reporting.WinForms
         Public Property ShowFindControls As Boolean = True
         Public Property ShowPageNavigationControls As Boolean = True
         Public Property ZoomMode As ZoomMode = ZoomMode.Percent
-        Private displayModeShown As DisplayMode = DisplayMode.Normal
-
+        ' The control shows no report, so there is no display mode to change.
         Public Sub SetDisplayMode(ByVal mode As DisplayMode)
-            displayModeShown = mode
         End Sub
 
         Public Sub RefreshReport()
