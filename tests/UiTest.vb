@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports Mono.Data.Sqlite
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -42,17 +43,17 @@ Public MustInherit Class UiTest
     End Sub
 
     Protected Function Rows(ByVal sql As String) As DataTable
-        Using cn As New SqliteConnection(MDIMain1.strconnection)
+        Using cn As New SqliteConnection(MDIMain1.strconnection), cmd As New SqliteCommand(sql, cn)
             Dim table As New DataTable()
-            Call New SqliteDataAdapter(sql, cn).Fill(table)
+            Call New SqliteDataAdapter(cmd).Fill(table)
             Return table
         End Using
     End Function
 
     Protected Sub Exec(ByVal sql As String)
-        Using cn As New SqliteConnection(MDIMain1.strconnection)
+        Using cn As New SqliteConnection(MDIMain1.strconnection), cmd As New SqliteCommand(sql, cn)
             cn.Open()
-            Call New SqliteCommand(sql, cn).ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         End Using
     End Sub
 
@@ -82,6 +83,17 @@ Public MustInherit Class UiTest
     Protected Function LastLog() As String
         Dim r As DataRow = Rows("SELECT IDCorp, IDUser, LogCommand FROM JasminLogs ORDER BY IDTBAUTO DESC LIMIT 1").Rows(0)
         Return r(0) & "|" & r(1) & "|" & r(2)
+    End Function
+
+    <DllImport("libc")>
+    Private Shared Function readlink(ByVal path As String, ByVal buffer() As Byte, ByVal size As IntPtr) As IntPtr
+    End Function
+
+    ''' <summary>How many of this process's file handles are open on the test's database: a connection left open keeps one.</summary>
+    Protected Function OpenDatabaseFiles() As Integer
+        Dim target(4095) As Byte
+        Return Directory.GetFileSystemEntries("/proc/self/fd").Count(
+            Function(fd) Text.Encoding.UTF8.GetString(target, 0, Math.Max(0, readlink(fd, target, New IntPtr(target.Length)).ToInt32())) = Path.Combine(Folder, "jasmine.db"))
     End Function
 
     Protected Shared Sub ClickRow(ByVal grid As DataGridView, ByVal index As Integer)

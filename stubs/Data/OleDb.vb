@@ -38,7 +38,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            Return New SqliteDataAdapter(SelectCommand.Translated()).Fill(dataSet, srcTable)
+            Return SelectCommand.Run(Function(c) New SqliteDataAdapter(c).Fill(dataSet, srcTable))
         End Function
     End Class
 

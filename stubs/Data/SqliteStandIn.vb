@@ -51,8 +51,20 @@ Namespace Global.System.Data
             Return Inner
         End Function
 
+        ''' <summary>
+        ''' Runs work on the translated command, then drops its prepared statements: SQLite keeps the
+        ''' file open after Close while any are left, where the real providers let it go.
+        ''' </summary>
+        Friend Function Run(Of T)(ByVal work As Func(Of SqliteCommand, T)) As T
+            Try
+                Return work(Translated())
+            Finally
+                Inner.CommandText = Nothing
+            End Try
+        End Function
+
         Public Function ExecuteNonQuery() As Integer
-            Return Translated().ExecuteNonQuery()
+            Return Run(Function(c) c.ExecuteNonQuery())
         End Function
     End Class
 
