@@ -9,26 +9,26 @@ Public Class Classlogs
         Dim str As String = MDIMain1.strconnection
         Dim cn As New OleDb.OleDbConnection(str)
 
-        With cn
-            If .State = ConnectionState.Open Then .Close()
-            .ConnectionString = str
-            .Open()
-        End With
-
-        ' OleDb binds "?" by position, ignoring names, so the Add calls must keep column order;
-        ' SaveDate uses the server clock.
-        Dim cmd As New OleDb.OleDbCommand("INSERT INTO JasminLogs (IDCorp, IDUser, SaveDate, LogCommand)  VALUES (?,?,getdate(),? )", cn)
-        ' Nothing arguments are stored as empty strings.
-        cmd.Parameters.AddWithValue("@IDCorp", If(IDCorp, String.Empty))
-        cmd.Parameters.AddWithValue("@IDUser", If(IDUser, String.Empty))
-        cmd.Parameters.AddWithValue("@LogCommand", If(LogCommand, String.Empty))
-
-        ' Failures only show a message; callers are not told.
+        ' Failures, an unreachable database among them, only show a message; callers are not told.
         Try
+            With cn
+                If .State = ConnectionState.Open Then .Close()
+                .ConnectionString = str
+                .Open()
+            End With
+
+            ' OleDb binds "?" by position, ignoring names, so the Add calls must keep column order;
+            ' SaveDate uses the server clock.
+            Dim cmd As New OleDb.OleDbCommand("INSERT INTO JasminLogs (IDCorp, IDUser, SaveDate, LogCommand)  VALUES (?,?,getdate(),? )", cn)
+            ' Nothing arguments are stored as empty strings.
+            cmd.Parameters.AddWithValue("@IDCorp", If(IDCorp, String.Empty))
+            cmd.Parameters.AddWithValue("@IDUser", If(IDUser, String.Empty))
+            cmd.Parameters.AddWithValue("@LogCommand", If(LogCommand, String.Empty))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -3451", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        cn.Close()
 
     End Sub
 End Class

@@ -58,6 +58,7 @@ GROUP BY JasminQRCreate.IDTBAUTO, JasminQRCreate.QRGenkeyShort, JasminQRCreate.T
         ' this order must follow the SQL.
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         ' On an empty result both grids are cleared and the cook button is disabled, so no earlier
         ' selection can be cooked.
         If objDataSet.Tables("modelist").Rows.Count <> 0 Then
@@ -101,6 +102,7 @@ GROUP BY JasminQRCreate.IDTBAUTO, JasminQRCreate.QRGenkeyShort, JasminQRCreate.T
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@QRGenkeyShort", select1 & "")
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         If objDataSet.Tables("modelist").Rows.Count <> 0 Then
             With DataGridView2
 
@@ -183,6 +185,7 @@ GROUP BY JasminQRCreate.IDCorp,JasminOrderFood.IDKeyGenFood, JasminOrderFood.Nam
         Dim objDataAdapter As New OleDbDataAdapter(SQL, objConnection)
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         If objDataSet.Tables("modelist").Rows.Count <> 0 Then
             With DataGridView1
 
@@ -226,6 +229,7 @@ ORDER BY ConSavedate1"
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDKeyGenFood", IDTBAUTOQRC & "")
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         If objDataSet.Tables("modelist").Rows.Count <> 0 Then
             With DataGridView2
 

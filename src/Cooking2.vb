@@ -19,6 +19,7 @@ Public Class Cooking2
     ''' </summary>
     Dim strconnection As String = MDIMain1.strconnection
     Dim numfood1 As Integer
+    Dim foodrows1 As DataTable
 
     Private Sub Cooking2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call ShowCook1()
@@ -55,11 +56,13 @@ Public Class Cooking2
         da.SelectCommand.Parameters.AddWithValue("@IDKeyGenFood", If(Cooking1.IDgenKeyFood, ""))
         da.SelectCommand.Parameters.AddWithValue("@IDCorp", If(MDIMain1.IDCorp, ""))
         da.Fill(dsinfra, "modelist")
+        cn.Close()
         TextBox2.Text = dsinfra.Tables("modelist").Rows.Count()
-        ' This row count is kept as the quantity for the later counter update, the printed ticket
-        ' and the log. It is read now, while the rows are still 'Order'. After CookingFoodOrder
-        ' runs they no longer match this query.
+        ' This row count is kept as the quantity for the printed ticket and the log, and the rows for
+        ' the counter update. They are read now, while the rows are still 'Order'. After
+        ' CookingFoodOrder runs they no longer match this query.
         numfood1 = dsinfra.Tables("modelist").Rows.Count()
+        foodrows1 = dsinfra.Tables("modelist")
 
         If dsinfra.Tables("modelist").Rows.Count() <> 0 Then
 
@@ -105,6 +108,7 @@ ORDER BY ConSavedate1"
         da.SelectCommand.Parameters.AddWithValue("@IDKeyGenFood", If(Cooking1.IDTBAUTOQRC, ""))
         da.SelectCommand.Parameters.AddWithValue("@IDCorp", If(MDIMain1.IDCorp, ""))
         da.Fill(dsinfra, "modelist")
+        cn.Close()
         TextBox2.Text = dsinfra.Tables("modelist").Rows.Count()
         If dsinfra.Tables("modelist").Rows.Count() <> 0 Then
 
@@ -146,14 +150,15 @@ ORDER BY ConSavedate1"
         Try
 
             cm.ExecuteNonQuery()
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4100 : Account created")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4100 : Account created")
             Form1.ShowAll2()
             Form1.ToolStripButton7.Enabled = False
             Me.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4101 : Account create fail")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4101 : Account create fail")
         End Try
+        cn.Close()
     End Sub
     Sub CookingFoodOrder2()
 
@@ -171,14 +176,15 @@ ORDER BY ConSavedate1"
         Try
 
             cm.ExecuteNonQuery()
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4100 : Account created")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4100 : Account created")
             Form1.ShowAll2()
             Form1.ToolStripButton7.Enabled = False
             Me.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4101 : Account create fail")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4101 : Account create fail")
         End Try
+        cn.Close()
     End Sub
     Sub CookingQR()
 
@@ -188,18 +194,21 @@ ORDER BY ConSavedate1"
             .ConnectionString = strconnection
             .Open()
         End With
-        Dim sumorder As Integer
-        ' The amount is the count taken when the dialog loaded, not the number of rows the order
-        ' update actually changed.
-        sumorder = 0 + numfood1
-
         Dim cm As OleDbCommand = New OleDbCommand(String.Empty, cn)
+        ' Each QR row adds the rows of its own key taken when the dialog loaded, not the number of
+        ' rows the order update actually changed: one CASE a row, whose parameter comes ahead of
+        ' the IN-list marks.
+        Dim sumorder As String = "0"
+        For Each row As DataRow In foodrows1.Rows
+            cm.Parameters.AddWithValue("@Row" & cm.Parameters.Count, row("QRGenkeyShort"))
+            sumorder &= " + CASE WHEN JasminQRCreate.QRGenkeyShort = ? THEN 1 ELSE 0 END"
+        Next
         Dim qrMarks As String = AddQRKeyParameters(cm)
 
         If statusFood = "Sold Out" Then
 
-            ' sumorder is an Integer, so it can be joined into the SQL without quoting. With
-            ' numfood1 = 3, each matching 'Ready' QR row gets FoodCancelNumber + 3.
+            ' With two rows loaded for Q1 and one for Q2, Q1 gets FoodCancelNumber + 2 and Q2
+            ' gets + 1.
             cm.CommandText = "UPDATE  JasminQRCreate SET FoodCancelNumber = FoodCancelNumber + " & sumorder & "  where JasminQRCreate.QRGenkeyShort IN (" & qrMarks & ") " _
                 & " AND (JasminQRCreate.Status = 'Ready') AND (JasminQRCreate.IDCorp = ?)"
         Else
@@ -207,27 +216,27 @@ ORDER BY ConSavedate1"
             cm.CommandText = "UPDATE  JasminQRCreate SET FoodCookingNumber = FoodCookingNumber + " & sumorder & "  where JasminQRCreate.QRGenkeyShort IN (" & qrMarks & ") " _
                 & " AND (JasminQRCreate.Status = 'Ready') AND (JasminQRCreate.IDCorp = ?)"
         End If
-        ' This is the only non-QR parameter, and it follows the IN-list marks to match the single
-        ' trailing "?".
+        ' This follows the IN-list marks to match the single trailing "?".
         cm.Parameters.AddWithValue("@IDCorp", If(MDIMain1.IDCorp, ""))
 
         Try
 
             cm.ExecuteNonQuery()
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4100 : Account created")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4100 : Account created")
             Form1.ShowAll2()
             Form1.ToolStripButton7.Enabled = False
             Me.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4101 : Account create fail")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4101 : Account create fail")
         End Try
+        cn.Close()
     End Sub
 
     ''' <summary>
     ''' Turns Cooking1.select1 into one positional "?" per QR key and adds a matching parameter for
     ''' each, in order. OLE DB binds parameters by position, not name, so callers must run this
-    ''' before adding any other parameter and place the returned marks first in their SQL. The keys
+    ''' after adding the parameters of any marks that stand before the returned ones in their SQL. The keys
     ''' are split on "','", so "A1','B2" gives two parameters and returns "?, ?". A string without
     ''' that separator gives a single key.
     ''' </summary>
@@ -295,6 +304,8 @@ ORDER BY ConSavedate1"
         ' CookingFoodOrder must run before CookingQR. Both read statusFood, which is set on the
         ' lines above.
         Call CookingFoodOrder()
+        ' The order update closes the dialog only when it succeeded; otherwise nothing was cooked.
+        If Not IsDisposed Then Exit Sub
         Call CookingQR()
         Cooking1.refe1()
         Cooking1.refe2()
@@ -319,6 +330,8 @@ ORDER BY ConSavedate1"
         Call report2show()
         Call Print()
         Call CookingFoodOrder()
+        ' The order update closes the dialog only when it succeeded; otherwise nothing was cooked.
+        If Not IsDisposed Then Exit Sub
         Call CookingQR()
 
         Cooking1.refe1()
@@ -427,6 +440,7 @@ ORDER BY ConSavedate1"
         ev.Graphics.FillRectangle(Brushes.White, adjustedRect)
         ' Draw the report content.
         ev.Graphics.DrawImage(pageImage, adjustedRect)
+        pageImage.Dispose()
         ' Prepare for the Next page.
         m_currentPageIndex += 1
         ' Specify if more pages are needed.
@@ -447,6 +461,8 @@ ORDER BY ConSavedate1"
         statusFood = "Sold Out"
         statusFoodTH = "อาหารหมด"
         Call CookingFoodOrder()
+        ' The order update closes the dialog only when it succeeded; otherwise nothing was cooked.
+        If Not IsDisposed Then Exit Sub
         Call CookingQR()
 
         Cooking1.refe1()

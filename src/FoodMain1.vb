@@ -63,6 +63,7 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         ' match the order of the marks in the SQL.
         da.SelectCommand.Parameters.AddWithValue("?", MDIMain1.IDCorp)
         da.Fill(ds, "modelist")
+        mycon.Close()
         ' With no rows the grid is unbound and has no columns, so ColorDG1 is only called when
         ' rows exist; it indexes columns by number.
         If ds.Tables("modelist").Rows.Count <> 0 Then
@@ -223,6 +224,7 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         Dim fs As New FileStream(pathpic, FileMode.Open, FileAccess.Read)
         Dim br As New BinaryReader(fs)
         img = br.ReadBytes(CInt(fs.Length))
+        br.Close()
         '---------------------------------
         Dim Connect1 As New SqlConnection(MDIMain1.strconnection1)
         ' Parameters bind by name, so @1 goes to PicturesFood even though it is listed last.
@@ -233,16 +235,19 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
 
         Dim comdb1 As New SqlCommand(Sqlstr1, Connect1)
         Connect1.Open()
-        With comdb1
-            .Parameters.Add(New SqlParameter("@1", img))
-            .Parameters.AddWithValue("@2", MDIMain1.IDCorp)
-            .Parameters.AddWithValue("@3", keyshort)
-            .Parameters.AddWithValue("@4", TextBox1.Text)
-            .Parameters.AddWithValue("@5", TextBox2.Text)
-            Dim re1 As Integer = .ExecuteNonQuery()
-            MsgBox("ระบบทำการสร้างเมนูใหม่เรียบร้อย และเปิดให้ลูกค้าเห็นเมนูเรียบร้อย", MsgBoxStyle.Information, )
-        End With
-        Connect1.Close()
+        Try
+            With comdb1
+                .Parameters.Add(New SqlParameter("@1", img))
+                .Parameters.AddWithValue("@2", MDIMain1.IDCorp)
+                .Parameters.AddWithValue("@3", keyshort)
+                .Parameters.AddWithValue("@4", TextBox1.Text)
+                .Parameters.AddWithValue("@5", TextBox2.Text)
+                Dim re1 As Integer = .ExecuteNonQuery()
+                MsgBox("ระบบทำการสร้างเมนูใหม่เรียบร้อย และเปิดให้ลูกค้าเห็นเมนูเรียบร้อย", MsgBoxStyle.Information, )
+            End With
+        Finally
+            Connect1.Close()
+        End Try
 
     End Sub
     Sub DelFoodDB()
@@ -285,8 +290,9 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
 
         Dim img As Byte() = DataGridView1.CurrentRow.Cells(5).Value
 
-        Using ms As MemoryStream = New MemoryStream(img)
-            PictureBox1.Image = System.Drawing.Image.FromStream(ms)
+        ' The picture is copied, because an image read from a stream needs that stream for as long as it lives.
+        Using ms As MemoryStream = New MemoryStream(img), picture As Image = System.Drawing.Image.FromStream(ms)
+            PictureBox1.Image = New Bitmap(picture)
         End Using
 
         PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage

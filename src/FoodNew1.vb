@@ -48,6 +48,7 @@ Public Class FoodNew1
         Dim br1 As New IO.BinaryReader(fs1)
         ' The whole picture file is read into memory and stored as bytes in PicturesFood.
         image1 = br1.ReadBytes(fs1.Length)
+        br1.Close()
         Dim conn1 As New SqlConnection(MDIMain1.strconnection1)
         ' Status 'Enable' shows the dish to customers at once, and SaveDate takes the database
         ' server's clock.
@@ -55,15 +56,19 @@ Public Class FoodNew1
 
         Dim cmd1 As New SqlCommand(dbsave1, conn1)
         conn1.Open()
-        With cmd1
-            .Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
-            .Parameters.AddWithValue("@IDKeyGenFood", keyshort & "")
-            .Parameters.AddWithValue("@NameFood", TextBox1.Text)
-            .Parameters.AddWithValue("@PriceFood", TextBox2.Text)
-            .Parameters.Add(New SqlParameter("@1", image1))
-            .ExecuteNonQuery()
-        End With
-        MsgBox("ระบบทำการสร้างเมนูใหม่เรียบร้อย และเปิดให้ลูกค้าเห็นเมนูเรียบร้อย", MsgBoxStyle.Information)
+        Try
+            With cmd1
+                .Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
+                .Parameters.AddWithValue("@IDKeyGenFood", keyshort & "")
+                .Parameters.AddWithValue("@NameFood", TextBox1.Text)
+                .Parameters.AddWithValue("@PriceFood", TextBox2.Text)
+                .Parameters.Add(New SqlParameter("@1", image1))
+                .ExecuteNonQuery()
+            End With
+            MsgBox("ระบบทำการสร้างเมนูใหม่เรียบร้อย และเปิดให้ลูกค้าเห็นเมนูเรียบร้อย", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
         conn1.Close()
 

@@ -24,6 +24,7 @@ Public Class Form1
         Dim objDataAdapter As New OleDbDataAdapter(SQL, objConnection)
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         If objDataSet.Tables("modelist").Rows.Count <> 0 Then
             With DataGridView1
                 .DataSource = objDataSet.Tables("modelist")
@@ -49,6 +50,7 @@ Public Class Form1
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@QRGenkeyShort", QRGenkeyShort & "")
         objDataAdapter.SelectCommand.Parameters.AddWithValue("@IDCorp", MDIMain1.IDCorp & "")
         objDataAdapter.Fill(objDataSet, "modelist")
+        objConnection.Close()
         With DataGridView2
             .DataSource = objDataSet.Tables("modelist")
             .Columns(0).Visible = False

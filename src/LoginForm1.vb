@@ -21,6 +21,7 @@ Public Class LoginForm1
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -3451-12", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        cnn.Close()
     End Sub
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
@@ -40,9 +41,10 @@ Public Class LoginForm1
                 da.SelectCommand.Parameters.AddWithValue("@MailUser", UsernameTextBox.Text)
                 da.SelectCommand.Parameters.AddWithValue("@PasswordUser", PasswordTextBox.Text)
                 da.Fill(ds, "sqloutput")
+                cnn.Close()
                 If ds.Tables("sqloutput").Rows.Count <> 0 Then
                     MDIMain1.IDCorp = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
-                    MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
+                    MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("MailUser"), String)
                     MDIMain1.NameLogin = CType(ds.Tables("sqloutput").Rows(0)("NameUser"), String)
                     Me.Visible = False
                     Call Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4000 : Login success")
@@ -52,6 +54,8 @@ Public Class LoginForm1
                     PasswordTextBox.Clear()
                     Call Classlogs.LogsSave(TextBox1.Text, UsernameTextBox.Text, "4002 : Login Fail")
                 End If
+        Else
+            MessageBox.Show("ไม่สามารถเชื่อมต่อฐานข้อมูลได้ กรุณาทำรายการใหม่อีกครั้ง", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
 
@@ -101,6 +105,8 @@ Public Class LoginForm1
             Dim The_response As HttpWebResponse = The_request.GetResponse()
             Dim The_x_Reader As StreamReader = New StreamReader(The_response.GetResponseStream())
             Dim The_New_Version As String = The_x_Reader.ReadToEnd()
+            The_x_Reader.Close()
+            The_response.Close()
             Dim The_Current_Version As String = Application.ProductVersion
 
             If The_New_Version.Contains(The_Current_Version) Then
@@ -126,9 +132,10 @@ Public Class LoginForm1
             strSQL = "select * from JasminAccount where IDCorp ='999999' and MailUser ='demo' and PasswordUser ='demo' and Status = 'Enable' "
             Dim da As New OleDb.OleDbDataAdapter(strSQL, cnn)
             da.Fill(ds, "sqloutput")
+            cnn.Close()
             If ds.Tables("sqloutput").Rows.Count <> 0 Then
                 MDIMain1.IDCorp = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
-                MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
+                MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("MailUser"), String)
                 MDIMain1.NameLogin = CType(ds.Tables("sqloutput").Rows(0)("NameUser"), String)
                 Me.Visible = False
                 Call Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4000 : Login success")
@@ -138,6 +145,8 @@ Public Class LoginForm1
                 PasswordTextBox.Clear()
                 Call Classlogs.LogsSave(TextBox1.Text, UsernameTextBox.Text, "4002 : Login Fail")
             End If
+        Else
+            MessageBox.Show("ไม่สามารถเชื่อมต่อฐานข้อมูลได้ กรุณาทำรายการใหม่อีกครั้ง", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
@@ -155,9 +164,10 @@ Public Class LoginForm1
             strSQL = "select * from JasminAccount where IDCorp ='999999' and MailUser ='demo' and PasswordUser ='demo' and Status = 'Enable' "
             Dim da As New OleDb.OleDbDataAdapter(strSQL, cnn)
             da.Fill(ds, "sqloutput")
+            cnn.Close()
             If ds.Tables("sqloutput").Rows.Count <> 0 Then
                 MDIMain1.IDCorp = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
-                MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("IDCorp"), String)
+                MDIMain1.IDUSER = CType(ds.Tables("sqloutput").Rows(0)("MailUser"), String)
                 MDIMain1.NameLogin = CType(ds.Tables("sqloutput").Rows(0)("NameUser"), String)
                 Me.Visible = False
                 Call Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4000 : Login success")
@@ -167,6 +177,8 @@ Public Class LoginForm1
                 PasswordTextBox.Clear()
                 Call Classlogs.LogsSave(TextBox1.Text, UsernameTextBox.Text, "4002 : Login Fail")
             End If
+        Else
+            MessageBox.Show("ไม่สามารถเชื่อมต่อฐานข้อมูลได้ กรุณาทำรายการใหม่อีกครั้ง", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 

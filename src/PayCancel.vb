@@ -23,12 +23,13 @@ Public Class PayCancel
         addrecord.Parameters.AddWithValue("@IDTBAUTO", CStr(Form1.IDTBAUTOQRC))
         Try
             addrecord.ExecuteNonQuery()
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4100 : Account created")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4100 : Account created")
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDCorp, "4101 : Account create fail")
+            Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4101 : Account create fail")
         End Try
+        conn.Close()
     End Sub
 
     Dim note1 As String

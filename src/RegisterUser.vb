@@ -44,6 +44,7 @@ Public Class RegisterUser
             MessageBox.Show("ไม่สามารถเพิ่มข้อมูลในระบบได้ -4101", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Classlogs.LogsSave(TextBox1.Text, TextBox3.Text, "4101 : Account create fail")
         End Try
+        cn.Close()
         Me.Close()
     End Sub
 End Class

@@ -3,6 +3,7 @@ Public Class KitchenTests
 
     Public Sub New()
         MDIMain1.IDCorp = "999999"
+        MDIMain1.IDUSER = "demo"
         Exec("INSERT INTO JasminQRCreate (IDCorp, QRGenkeyShort, TableNumber, CustomersNumber, SaveDate1, Status) VALUES " &
              "('999999', 'Q1', '5', 2, '2026-12-15 12:00:00', 'Ready'), ('999999', 'Q2', '7', 3, '2026-12-15 12:05:00', 'Ready'), " &
              "('999999', 'Q3', '9', 1, '2026-12-15 11:00:00', 'Cancel'), ('111111', 'Q9', '1', 1, '2026-12-15 11:00:00', 'Ready')")
@@ -51,6 +52,7 @@ Public Class KitchenTests
         ClickRow(Forms.Cooking1.DataGridView2, 1)
         Assert.True(Forms.Cooking1.ToolStripButton2.Enabled)
         Assert.Equal({"F2", "Pad Thai", "Q1", "5"}, {Forms.Cooking1.IDgenKeyFood, Forms.Cooking1.namefood, Forms.Cooking1.select1, Forms.Cooking1.Table1})
+        Assert.Equal(0, OpenDatabaseFiles())
     End Sub
 
     <Fact>
@@ -60,6 +62,7 @@ Public Class KitchenTests
         Assert.Equal({"F1 Tom Yum 3", "F2 Pad Thai 1"}, Shown(Forms.Cooking1.DataGridView1))
         ClickRow(Forms.Cooking1.DataGridView1, 0)
         Assert.Equal({"Q1 Tom Yum 5 12:00:00", "Q1 Tom Yum 5 12:00:00", "Q2 Tom Yum 7 12:05:00"}, Shown(Forms.Cooking1.DataGridView2))
+        Assert.Equal(0, OpenDatabaseFiles())
     End Sub
 
     <Fact>
@@ -86,6 +89,7 @@ Public Class KitchenTests
         Assert.Equal("2/0", Counters("Q1"))
         Assert.Equal("0/0", Counters("Q2"))
         Assert.Equal(logs + 2, Rows("SELECT * FROM JasminLogs").Rows.Count)
+        Assert.Equal("999999|demo|4100 : Account created", LastLog())
         Dim lines As String() = Forms.Cooking1.ListBox1.Items.Cast(Of String).ToArray()
         Assert.Equal(6, lines.Length)
         Assert.EndsWith(" : F1 - Tom Yum", lines(2))
@@ -120,11 +124,14 @@ Public Class KitchenTests
     End Sub
 
     <Fact>
-    Sub SeveralQRKeysInOneSelectionEachGetAParameter()
+    Sub SeveralQRKeysInOneSelectionEachGetAParameterAndTheirOwnCount()
+        Forms.Cooking1.Show()
         Forms.Cooking1.select1 = "Q1','Q2"
         Forms.Cooking1.IDgenKeyFood = "F1"
         Forms.Cooking2.Show()
         Assert.Equal("3", Forms.Cooking2.TextBox2.Text)
+        Forms.Cooking2.Button1.PerformClick()
+        Assert.Equal({"2/0", "1/0"}, {Counters("Q1"), Counters("Q2")})
     End Sub
 
     <Fact>

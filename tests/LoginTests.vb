@@ -27,10 +27,10 @@ Public Class LoginTests
         ' Returns once closing the main window has ended the program.
         Global.JASMINE.My.MyProject.Application.Run(New String() {})
         Assert.Equal("123456", MDIMain1.IDCorp)
-        Assert.Equal("123456", MDIMain1.IDUSER)
+        Assert.Equal("a@b.c", MDIMain1.IDUSER)
         Assert.Equal("Somchai", MDIMain1.NameLogin)
         Assert.Contains("Somchai", seen)
-        Assert.Equal("123456|123456|4000 : Login success", LastLog())
+        Assert.Equal("123456|a@b.c|4000 : Login success", LastLog())
     End Sub
 
     <Fact>
@@ -59,6 +59,7 @@ Public Class LoginTests
         Assert.False(Forms.LoginForm1.Visible)
         Assert.Equal("999999", MDIMain1.IDCorp)
         Assert.Equal("demo", MDIMain1.NameLogin)
+        Assert.Equal("demo", MDIMain1.IDUSER)
     End Sub
 
     <Fact>
@@ -68,6 +69,7 @@ Public Class LoginTests
         Forms.LoginForm1.Cancel.PerformClick()
         Assert.Equal("|demo|4003 : Close the app on login", LastLog())
         Assert.False(Application.OpenForms.OfType(Of LoginForm1).Any())
+        Assert.Equal(0, OpenDatabaseFiles())
     End Sub
 
     <Fact>

@@ -34,6 +34,7 @@ Public Class MenuTests
         Forms.FoodMain1.ToolStripButton7.PerformClick()
         Assert.Equal({"Pad Thai"}, MenuNames())
         Assert.Equal("Disabled", Rows("SELECT Status FROM JasminFood WHERE NameFood = 'Tom Yum'").Rows(0)(0))
+        Assert.Equal(0, OpenDatabaseFiles())
     End Sub
 
     <Fact>

@@ -42,6 +42,7 @@ Public Class OrderTests
         Assert.Null(Forms.Form1.QRGenkeyShort)
         Assert.Null(Forms.Form1.DataGridView2.DataSource)
         Assert.False(Forms.Form1.ToolStripButton7.Enabled)
+        Assert.Equal(0, OpenDatabaseFiles())
     End Sub
 
     <Fact>
