@@ -1,6 +1,6 @@
 Public Class Classlogs
-    Public Shared Sub Write(ByVal species1 As String)
-        MessageBox.Show("ไม่พบข้อมูลบนระบบ " & species1 & " กรุณาทำรายการใหม่อีกครั้ง", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+    Public Shared Sub Write(ByVal systemName As String)
+        MessageBox.Show("ไม่พบข้อมูลบนระบบ " & systemName & " กรุณาทำรายการใหม่อีกครั้ง", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 
 
