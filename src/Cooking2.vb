@@ -10,7 +10,6 @@ Public Class Cooking2
     Dim m_currentPageIndex As Integer
     Dim m_streams As IList(Of Stream)
 
-    Dim print1P As String
     Dim statusFood As String
     Dim statusFoodTH As String
     ''' <summary>
@@ -241,7 +240,7 @@ ORDER BY ConSavedate1"
     ''' that separator gives a single key.
     ''' </summary>
     Private Function AddQRKeyParameters(ByVal cmd As OleDbCommand) As String
-        Dim keys() As String = Convert.ToString(Cooking1.select1).Split(New String() {"','"}, StringSplitOptions.None)
+        Dim keys() As String = Cooking1.select1.Split(New String() {"','"}, StringSplitOptions.None)
         Dim marks As New List(Of String)()
         For i As Integer = 0 To keys.Length - 1
             cmd.Parameters.AddWithValue("@QRGenkeyShort" & i, keys(i))
@@ -385,7 +384,7 @@ ORDER BY ConSavedate1"
 
         ' Renders each page as EMF on a 2in by 8in page with no margins. The sizes here set the
         ' printed ticket's size.
-        print1P = "<DeviceInfo>" +
+        Dim deviceInfo As String = "<DeviceInfo>" +
       "<OutputFormat>EMF</OutputFormat>" +
       "<PageWidth>2in</PageWidth>" +
       "<PageHeight>8in</PageHeight>" +
@@ -394,8 +393,6 @@ ORDER BY ConSavedate1"
       "<MarginRight>0in</MarginRight>" +
       "<MarginBottom>0in</MarginBottom>" +
       "</DeviceInfo>"
-
-        Dim deviceInfo As String = print1P
 
         Dim warnings() As Warning
         ' A new list on every export drops pages left over from an earlier render.

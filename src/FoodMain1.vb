@@ -211,8 +211,6 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         ShowMenuAll1()
     End Sub
     Sub Genkey()
-        Randomize()
-        keyshort = CInt(Int(9999 * Rnd() + 1)) 'หลักใน 10000
         ' Next's upper bound is exclusive, so the key is a four-digit string from 1000 to 9999.
         keyshort = gen2.Next(1000, 10000).ToString
     End Sub
@@ -242,7 +240,7 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
                 .Parameters.AddWithValue("@3", keyshort)
                 .Parameters.AddWithValue("@4", TextBox1.Text)
                 .Parameters.AddWithValue("@5", TextBox2.Text)
-                Dim re1 As Integer = .ExecuteNonQuery()
+                .ExecuteNonQuery()
                 MsgBox("ระบบทำการสร้างเมนูใหม่เรียบร้อย และเปิดให้ลูกค้าเห็นเมนูเรียบร้อย", MsgBoxStyle.Information, )
             End With
         Finally
@@ -260,7 +258,7 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         With comdb1
             .Parameters.AddWithValue("@1", IDMenu)
             .Parameters.AddWithValue("@2", MDIMain1.IDCorp)
-            Dim re1 As Integer = .ExecuteNonQuery()
+            .ExecuteNonQuery()
             MsgBox("ระบบดำเนินการลบข้อมูลเรียบร้อยแล้ว", MsgBoxStyle.Information, )
         End With
         Connect1.Close()
@@ -282,7 +280,6 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
         command1 = "Edit"
         ' IDMenu is the IDTBAUTO key that DelFoodDB hides.
         IDMenu = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
-        TextBox1.Text = DataGridView1.Item(3, DataGridView1.CurrentRow.Index).Value
         TextBox1.Text = DataGridView1.Item(3, DataGridView1.CurrentRow.Index).Value
         TextBox2.Text = DataGridView1.Item(4, DataGridView1.CurrentRow.Index).Value
         ComboBox1.Text = DataGridView1.Item(7, DataGridView1.CurrentRow.Index).Value

@@ -32,9 +32,6 @@ Public Class FoodNew1
 
     Sub Genkey()
 
-        Randomize()
-        keyshort = CInt(Int(9999 * Rnd() + 1))
-
         ' Next excludes its upper bound, so the stored key is 1000 to 9999 and always four digits.
         keyshort = gen2.Next(1000, 10000).ToString
 

@@ -20,7 +20,7 @@ Public Class PayCancel
         ' OLE DB binds the ? placeholders by position, not by name, so the parameters must be
         ' added in the order StatusNote then IDTBAUTO.
         addrecord.Parameters.AddWithValue("@StatusNote", note1)
-        addrecord.Parameters.AddWithValue("@IDTBAUTO", CStr(Form1.IDTBAUTOQRC))
+        addrecord.Parameters.AddWithValue("@IDTBAUTO", Form1.IDTBAUTOQRC)
         Try
             addrecord.ExecuteNonQuery()
             Classlogs.LogsSave(MDIMain1.IDCorp, MDIMain1.IDUSER, "4100 : Account created")
