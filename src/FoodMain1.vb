@@ -265,7 +265,7 @@ FROM  JasminFood WHERE (Status = 'Enable' and IDCorp=?) order by IDTBAUTO desc"
 
     End Sub
     Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ChrW(8) Then
+        If Not IsNumeric(e.KeyChar) And e.KeyChar <> ChrW(Keys.Back) Then
 
             e.Handled = True
 

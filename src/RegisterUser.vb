@@ -23,7 +23,7 @@ Public Class RegisterUser
     End Sub
 
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
-        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
+        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
